@@ -1,0 +1,4 @@
+Partial Class frmMT0320
+    Inherits System.Windows.Forms.Form
+
+End Class
