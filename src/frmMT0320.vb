@@ -564,7 +564,34 @@ Partial Public Class frmMT0320
     End Sub
 
     Public Sub CreateExecute(Optional ByVal blnTestPrint As Boolean = False)
+        Dim i As Integer
 
+        If CheckPrint(False, blnTestPrint) = False Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        lblMessage.Text = " データ作成中・・・"
+
+        With ProgressBar1
+            .Maximum = dgvTAG.RowCount
+            .Value = 0
+            .Refresh()
+        End With
+
+        ' One line per row: its cells in column order, separated by commas.
+        For i = 0 To dgvTAG.RowCount - 1
+            If AppendLabelDat(String.Join(",", dgvTAG.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))) = -1 Then
+                MessageBox.Show("データファイルに書き込めませんでした。 処理を中止します。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit For
+            End If
+
+            With ProgressBar1
+                .Value += 1
+                .Refresh()
+            End With
+        Next
+
+        lblMessage.Text = ""
+        lblMessage.Refresh()
         Me.Cursor = Cursors.Default
 
     End Sub

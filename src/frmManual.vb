@@ -1,0 +1,4 @@
+Public Class frmManual
+    Inherits System.Windows.Forms.Form
+
+End Class

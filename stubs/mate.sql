@@ -1,0 +1,35 @@
+-- The stand-in database of the suite's masters (README), on PostgreSQL, with sample rows of company 1.
+-- Loading it again starts the tables afresh.
+SET client_min_messages = warning;
+DROP TABLE IF EXISTS TANTO, TENPO, BUMON, MAKER, SIIRE, KMF, SNAME, SYOHN;
+
+-- Staff: PASSWORD 0 is none.
+CREATE TABLE TANTO (KAISYA INTEGER, CD BIGINT, NM VARCHAR(40), PASSWORD INTEGER, TANTO_LEVEL INTEGER, PRIMARY KEY (KAISYA, CD));
+CREATE TABLE TENPO (KAISYA INTEGER, CD INTEGER, NM VARCHAR(40), PRIMARY KEY (KAISYA, CD));
+CREATE TABLE BUMON (KAISYA INTEGER, CD INTEGER, NM VARCHAR(40), PRIMARY KEY (KAISYA, CD));
+CREATE TABLE MAKER (KAISYA INTEGER, CD INTEGER, NM VARCHAR(40), PRIMARY KEY (KAISYA, CD));
+CREATE TABLE SIIRE (KAISYA INTEGER, CD INTEGER, NM VARCHAR(40), PRIMARY KEY (KAISYA, CD));
+-- Customers.
+CREATE TABLE KMF (KAISYA INTEGER, CD BIGINT, NM VARCHAR(40), PRIMARY KEY (KAISYA, CD));
+-- Names and settings: main 999 sub 200 to 205 are the tags' JAN prefixes (VALUE1) and default
+-- layout numbers (VALUE2), sub 40 the store lock, 49 and 50 the colour and size name flags.
+CREATE TABLE SNAME (KAISYA INTEGER, MAIN INTEGER, SUB BIGINT, NM VARCHAR(40), VALUE1 NUMERIC, VALUE2 NUMERIC, PRIMARY KEY (KAISYA, MAIN, SUB));
+-- Products: store 0 is the common row; DELDATE is the date of deletion, 0 while in use.
+CREATE TABLE SYOHN (KAISYA INTEGER, TENPO INTEGER, CD BIGINT, NM VARCHAR(60), BUMON INTEGER, SIIRE INTEGER, MAKER INTEGER,
+    TEIKA NUMERIC, UKIN NUMERIC, UKINS NUMERIC, DKIN NUMERIC, DKINS NUMERIC, HINBAN VARCHAR(20), COLOR VARCHAR(20),
+    SSIZE VARCHAR(20), COLONO INTEGER, SIZENO INTEGER, DELDATE INTEGER, PRIMARY KEY (KAISYA, TENPO, CD));
+
+INSERT INTO TANTO VALUES (1, 1, '山田 太郎', 0, 1), (1, 2, '鈴木 花子', 1234, 2), (1, 3, '佐藤 次郎', 0, 0);
+INSERT INTO TENPO VALUES (1, 1, '本店'), (1, 2, '駅前店');
+INSERT INTO BUMON VALUES (1, 10, '婦人服'), (1, 15, '紳士服'), (1, 20, '雑貨');
+INSERT INTO MAKER VALUES (1, 100, 'アオイ衣料'), (1, 200, 'ミドリ産業');
+INSERT INTO SIIRE VALUES (1, 300, '東京商事'), (1, 400, '大阪物産');
+INSERT INTO KMF VALUES (1, 1001, '高橋 一郎'), (1, 1002, '田中 美咲');
+INSERT INTO SNAME VALUES (1, 999, 200, '部門タグ', 20, 1), (1, 999, 201, '担当者タグ', 21, 2), (1, 999, 202, '顧客タグ', 22, 3),
+    (1, 999, 203, '割引タグ', 23, 4), (1, 999, 204, '値引タグ', 24, 5), (1, 999, 205, '商品タグ', 0, 6),
+    (1, 999, 40, '店舗ロック', 0, 0), (1, 999, 49, 'カラー名称', 1, 0), (1, 999, 50, 'サイズ名称', 1, 0);
+INSERT INTO SYOHN VALUES
+    (1, 0, 4901234567894, 'ウールセーター', 10, 300, 100, 6000, 5000, 5500, 2500, 2750, 'HB-001', 'ネイビー', 'M', 12, 2, 0),
+    (1, 2, 4901234567894, 'ウールセーター', 10, 300, 100, 6000, 4000, 4400, 2500, 2750, 'HB-001', 'ネイビー', 'M', 12, 2, 0),
+    (1, 0, 4901234567900, 'コットンシャツ', 15, 400, 200, 4000, 3000, 3300, 1500, 1650, 'HB-002', 'ホワイト', 'L', 1, 3, 0),
+    (1, 0, 4901234567917, '旧型トートバッグ', 20, 400, 200, 2000, 1500, 1650, 800, 880, 'HB-003', 'ベージュ', 'F', 5, 9, 20260101);
