@@ -60,6 +60,10 @@ Namespace System.Data.OracleClient
             Using rdr As NpgsqlDataReader = mcmd.ExecuteReader()
                 dtbRows.Load(rdr)
             End Using
+            ' Oracle names unquoted columns in upper case, PostgreSQL in lower case.
+            For Each col As DataColumn In dtbRows.Columns
+                col.ColumnName = col.ColumnName.ToUpperInvariant()
+            Next
             Return New OracleDataReader(dtbRows)
         End Function
     End Class
