@@ -1,7 +1,7 @@
+Imports System.Data.OracleClient
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
-Imports System.Xml.Linq
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -45,7 +45,7 @@ Friend Module Ui
                 Try
                     stp(frm)
                 Finally
-                    frm.Close()
+                    If Not frm.IsDisposed Then frm.Close()
                 End Try
             End Sub)
     End Sub
@@ -93,9 +93,14 @@ Friend Module Ui
         Answer(Sub(frm) frm.DialogResult = result)
     End Sub
 
-    ' Answers the next master search or picker with a double-click on the row of that code.
-    Sub Pick(ByVal lngCD As Long)
+    ' Answers the next master search or picker with a double-click on the row of that code, after a
+    ' search for strFind in a picker.
+    Sub Pick(ByVal lngCD As Long, Optional ByVal strFind As String = Nothing)
         Answer(Sub(frm)
+                   If strFind IsNot Nothing Then
+                       frm.Controls.OfType(Of TextBox).Single().Text = strFind
+                       frm.Controls.OfType(Of Button).Single().PerformClick()
+                   End If
                    Dim dgv As DataGridView = frm.Controls.OfType(Of DataGridView).Single()
                    Dim row As DataGridViewRow = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells(0).Value) = lngCD)
                    Raise(dgv, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, row.Index))
@@ -116,6 +121,19 @@ Friend Module Ui
         frm.ActiveControl = txt
         txt.Text = strText
         frm.ActiveControl = ctlNext
+    End Sub
+
+    ' Runs SQL of the tests' own on the stand-in database.
+    Sub Sql(ByVal strSQL As String)
+        Dim cnn As New OracleConnection With {.ConnectionString = XDocument.Parse(mstrSetting).Root.Element("オラクル").Value}
+
+        cnn.Open()
+        Try
+            Dim cmd As New OracleCommand With {.CommandText = strSQL, .Connection = cnn}
+            cmd.ExecuteReader().Close()
+        Finally
+            cnn.Close()
+        End Try
     End Sub
 
     Private Sub subAnswer(ByVal sender As Object, ByVal e As EventArgs)
