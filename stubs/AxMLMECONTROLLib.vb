@@ -11,7 +11,7 @@ Namespace AxMLMECONTROLLib
         Inherits Control
         Implements ISupportInitialize
 
-        Public Const C_ERR_PORT As Integer = 1
+        Private Const C_ERR_PORT As Integer = 1
 
         Public Property OcxState As AxHost.State
         Public Property LayoutFile As String

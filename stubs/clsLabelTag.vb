@@ -30,8 +30,8 @@ Namespace clsLabelTag
             Public lngJAN2 As Long
         End Structure
 
-        Public Const C_ERR_LAYOUT As Integer = 1    'レイアウトが読めない
-        Public Const C_ERR_FIELD As Integer = 2     'Item にない項目
+        Private Const C_ERR_LAYOUT As Integer = 1    'レイアウトが読めない
+        Private Const C_ERR_FIELD As Integer = 2     'Item にない項目
 
         Private ReadOnly mctlLabel As AxMLMECONTROLLib.AxMLmeControl
 

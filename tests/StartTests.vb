@@ -41,10 +41,10 @@ Public Class StartTests
         OnScreen(Sub(frm)
                      Press(frm, Keys.F1)
                      Assert.True(frm.IsDisposed)
+                     Dim xdcSetting As XDocument = XDocument.Load(Path.Combine(Folder, "Setting.xml"))
+                     Assert.Equal("3", xdcSetting.Root.Element("担当者").Value)
+                     Assert.Equal("0", xdcSetting.Root.Element("担当Level").Value)
                  End Sub, "担当者", "3", "担当Level", "9")
-        Dim xdcSetting As XDocument = XDocument.Load(Path.Combine(Folder, "Setting.xml"))
-        Assert.Equal("3", xdcSetting.Root.Element("担当者").Value)
-        Assert.Equal("0", xdcSetting.Root.Element("担当Level").Value)
     End Sub
 
 End Class

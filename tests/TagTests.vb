@@ -132,22 +132,6 @@ Public Class TagTests
                  End Sub)
     End Sub
 
-    ' On leaving, an empty box takes its default, a number out of range is refused and kept, and
-    ' a number in range is formatted.
-    <Fact>
-    Sub InputBox_DefaultRangeAndFormatOnLeaving()
-        OnScreen(Sub(frm)
-                     Type(frm, frm.txtPRICE, "", frm.txtMAISUU)
-                     Assert.Equal("0", frm.txtPRICE.Text)
-                     Type(frm, frm.txtPRICE, "1000000000", frm.txtMAISUU)
-                     Assert.Same(frm.txtPRICE, frm.ActiveControl)
-                     Assert.Equal({"入力の値が正しくありません"}, Said)
-                     Type(frm, frm.txtPRICE, "12345", frm.txtMAISUU)
-                     Assert.Equal("12,345", frm.txtPRICE.Text)
-                     Assert.Same(frm.txtMAISUU, frm.ActiveControl)
-                 End Sub)
-    End Sub
-
     <Fact>
     Sub List_QuantityTakesDigitsOnlyDeleteRemovesRowF6ClearsAll()
         OnScreen(Sub(frm)

@@ -38,7 +38,8 @@ Friend Module Ui
     End Sub
 
     ' Opens the screen as the program does, with the settings named changed in Setting.xml (name,
-    ' value, ...), runs the step on it and closes it; what the step throws is thrown here.
+    ' value, ...), runs the step on it and closes it, and puts Setting.xml back; what the step
+    ' throws is thrown here.
     Sub OnScreen(ByVal stp As Action(Of frmMT0320), ByVal ParamArray strSettings() As String)
         Run(Sub()
                 Dim frm As frmMT0320 = OpenScreen(strSettings)
@@ -46,6 +47,7 @@ Friend Module Ui
                     stp(frm)
                 Finally
                     If Not frm.IsDisposed Then frm.Close()
+                    File.WriteAllText(Path.Combine(Folder, "Setting.xml"), mstrSetting)
                 End Try
             End Sub)
     End Sub
