@@ -52,7 +52,7 @@ Friend Module Ui
             End Sub)
     End Sub
 
-    Sub Run(ByVal stp As Action)
+    Private Sub Run(ByVal stp As Action)
         Dim excStep As Exception = Nothing
 
         Said.Clear()
@@ -67,7 +67,7 @@ Friend Module Ui
         If excStep IsNot Nothing Then ExceptionDispatchInfo.Capture(excStep).Throw()
     End Sub
 
-    Function OpenScreen(ByVal ParamArray strSettings() As String) As frmMT0320
+    Private Function OpenScreen(ByVal ParamArray strSettings() As String) As frmMT0320
         Dim xdcSetting As XDocument = XDocument.Parse(mstrSetting)
         Dim frm As frmMT0320
         Dim blnShown As Boolean = False
