@@ -289,9 +289,9 @@ Partial Public Class frmMT0320
     Private Sub dgv会計_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTAG.CellClick
         Dim intRowIdx As Integer
 
-        If 0 < dgvTAG.RowCount Then
+        If 0 < dgvTAG.RowCount AndAlso btn12.Visible Then
             ' A click on column 7 removes that row at once, with no confirmation. Header clicks
-            ' (RowIndex -1) are ignored.
+            ' (RowIndex -1) are ignored, and so are clicks during a print run, which hides btn12.
             If e.ColumnIndex = 7 AndAlso 0 <= e.RowIndex Then
                 intRowIdx = e.RowIndex
                 dgvTAG.Rows.RemoveAt(intRowIdx)

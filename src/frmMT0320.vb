@@ -125,6 +125,11 @@ Partial Public Class frmMT0320
 
     End Sub
 
+    Private Sub frmMT0320_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        ' btn12 is hidden only during a print run, which the window stays open for.
+        If btn12.Visible = False Then e.Cancel = True
+    End Sub
+
     Private Sub frmMT0320_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         ' The staff member and level are saved so the next start can sign in as the same person.
@@ -433,7 +438,13 @@ Partial Public Class frmMT0320
 
         If CheckPrint(blnBold, blnTestPrint) = False Then Exit Sub
 
-        ' btn12 is hidden during the run so F12, which checks Visible, cannot start a second run.
+        ' Clear, test print and print are hidden during the run, so their keys, which check
+        ' Visible, cannot empty its list or start a second run; while btn12 is hidden, no row is
+        ' removed and the window stays open.
+        btn06.Visible = False
+        lbl06.Visible = False
+        btn09.Visible = False
+        lbl09.Visible = False
         btn12.Visible = False
         lbl12.Visible = False
 
@@ -534,6 +545,14 @@ Partial Public Class frmMT0320
 
             lngRet = MLmeControl1.Output()
 
+            ' If the printer reports an error for a label, all remaining rows are abandoned.
+            If lngRet <> 0 Then
+                MLmeControl1.ClosePort()
+                strMsg = "プリンター 出力エラー。" & lngRet.ToString
+                MessageBox.Show(strMsg, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit For
+            End If
+
             With ProgressBar1
                 .Value += 1
                 .Refresh()
@@ -556,7 +575,11 @@ Partial Public Class frmMT0320
         lblMessage.Text = ""
         lblMessage.Refresh()
 
-        ' btn12 is restored even after the loop ends early.
+        ' They are restored even after the loop ends early.
+        btn06.Visible = True
+        lbl06.Visible = True
+        btn09.Visible = True
+        lbl09.Visible = True
         btn12.Visible = True
         lbl12.Visible = True
         Me.Cursor = Cursors.Default

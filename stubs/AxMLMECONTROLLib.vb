@@ -1,6 +1,7 @@
 ' Stand-in for the SATO label printer's ActiveX control (a device's control; there is no COM here):
 ' it opens a printer of the system's list and, for each label, writes what it would print to
-' MT0320_SATO.txt in the system's temporary folder.
+' MT0320_SATO.txt in the system's temporary folder; a label that can't be written there is the
+' printer's output error.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.IO
@@ -12,6 +13,7 @@ Namespace AxMLMECONTROLLib
         Implements ISupportInitialize
 
         Private Const C_ERR_PORT As Integer = 1
+        Private Const C_ERR_OUTPUT As Integer = 2
 
         Public Property OcxState As AxHost.State
         Public Property LayoutFile As String
@@ -44,7 +46,11 @@ Namespace AxMLMECONTROLLib
                                      String.Concat(Fields.Select(Function(fld) fld.Key & "=" & fld.Value & vbLf)) & vbLf
 
             If mstrPrinter Is Nothing Then Return C_ERR_PORT
-            File.AppendAllText(Path.Combine(Path.GetTempPath(), "MT0320_SATO.txt"), strLabel)
+            Try
+                File.AppendAllText(Path.Combine(Path.GetTempPath(), "MT0320_SATO.txt"), strLabel)
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                Return C_ERR_OUTPUT
+            End Try
             Return 0
         End Function
 

@@ -18,13 +18,30 @@ Public Class PrintTests
         Return If(File.Exists(Printed), File.ReadAllText(Printed).Replace(Folder, ""), "")
     End Function
 
+    ' F9, F6, a click on 削除, F1 and closing the window, once a label is out, change nothing in the
+    ' run.
     <Fact>
     Sub Print_F12AsksThenPrintsEachRowsCopiesThroughItsLayout()
         File.Delete(Printed)
         OnScreen(Sub(frm)
+                     Dim tmrDuring As New Timer With {.Interval = 10}
+                     AddHandler tmrDuring.Tick, Sub()
+                                                    If frm.ProgressBar1.Value = 0 Then Return
+                                                    tmrDuring.Stop()
+                                                    Press(frm, Keys.F9)
+                                                    Press(frm, Keys.F6)
+                                                    Raise(frm.dgvTAG, "OnCellClick", New DataGridViewCellEventArgs(7, 0))
+                                                    Press(frm, Keys.F1)
+                                                    frm.Close()
+                                                End Sub
                      AddTwoRows(frm)
-                     Answer(DialogResult.Yes)
+                     Answer(Sub(dlg)
+                                dlg.DialogResult = DialogResult.Yes
+                                tmrDuring.Start()
+                            End Sub)
                      Press(frm, Keys.F12)
+                     tmrDuring.Dispose()
+                     Assert.False(frm.IsDisposed)
                      Assert.Equal({"登録されたタグを発行します。よろしいですか？　"}, Said)
                      Assert.Equal(2, frm.ProgressBar1.Value)
                  End Sub)
@@ -47,8 +64,8 @@ Public Class PrintTests
         Assert.DoesNotContain("BUMON=15", Labels())
     End Sub
 
-    ' No printer, nothing to print, "No" to the question, and a layout naming a field a tag lacks
-    ' (that row alone is skipped).
+    ' No printer, nothing to print, "No" to the question, a printer that fails its first label (the
+    ' rest are left), and a layout naming a field a tag lacks (that row alone is skipped).
     <Fact>
     Sub Print_Refusals()
         File.Delete(Printed)
@@ -59,6 +76,11 @@ Public Class PrintTests
                          AddTwoRows(frm)
                          Answer(DialogResult.No)
                          Press(frm, Keys.F12)
+                         Directory.CreateDirectory(Printed)
+                         Answer(DialogResult.Yes)
+                         Press(frm, Keys.F12)
+                         Assert.Equal(0, frm.ProgressBar1.Value)
+                         Directory.Delete(Printed)
                          frm.dgvTAG.Rows(0).Cells("LAYOUT").Value = "9_BAD.mllay"
                          Answer(DialogResult.Yes)
                          Press(frm, Keys.F12)
@@ -67,10 +89,13 @@ Public Class PrintTests
                          Assert.Equal({"印刷する行がありません。 処理を中止します。",
                                        "登録されたタグを発行します。よろしいですか？　",
                                        "登録されたタグを発行します。よろしいですか？　",
+                                       "プリンター 出力エラー。2",
+                                       "登録されたタグを発行します。よろしいですか？　",
                                        "2000150019806 レイアウトの作成に失敗しました。2",
                                        "プリンターが在りません、プリンタドライバーを確認して下さい。"}, Said)
                      End Sub)
         Finally
+            If Directory.Exists(Printed) Then Directory.Delete(Printed)
             File.Delete(Path.Combine(Folder, "Label", "9_BAD.mllay"))
         End Try
         Assert.DoesNotContain("BUMON=15", Labels())
