@@ -1,4 +1,0 @@
-Partial Class frmMT0320
-    Inherits System.Windows.Forms.Form
-
-End Class
