@@ -220,7 +220,7 @@ Partial Public Class frmMT0320
 
     '/**/#End Region
 
-    Private Sub DataGridView1_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvTAG.EditingControlShowing
+    Private Sub dgvTAG_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvTAG.EditingControlShowing
         ' The grid reuses one editing control, so these handlers are added on every edit and
         ' removed in CellEndEdit. Without that pairing they would stack and run several times per
         ' key.
@@ -248,7 +248,7 @@ Partial Public Class frmMT0320
         End If
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTAG.CellEndEdit
+    Private Sub dgvTAG_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTAG.CellEndEdit
         ' This must stay paired with the AddHandler calls in EditingControlShowing.
         RemoveHandler TextEditCtrl.KeyPress, AddressOf TextEditCtrl_KeyPress
         RemoveHandler TextEditCtrl.TextChanged, AddressOf TextEditCtrl_TextChanged
@@ -282,11 +282,11 @@ Partial Public Class frmMT0320
         End If
     End Sub
 
-    Private Sub dgvSyohn_SelectionChanged(sender As Object, e As EventArgs) Handles dgvTAG.SelectionChanged
+    Private Sub dgvTAG_SelectionChanged(sender As Object, e As EventArgs) Handles dgvTAG.SelectionChanged
 
     End Sub
 
-    Private Sub dgv会計_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTAG.CellClick
+    Private Sub dgvTAG_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTAG.CellClick
         Dim intRowIdx As Integer
 
         If 0 < dgvTAG.RowCount AndAlso btn12.Visible Then

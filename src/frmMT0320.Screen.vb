@@ -563,7 +563,7 @@ Partial Public Class frmMT0320
         lblMessage.Refresh()
     End Sub
 
-    Private Sub txtLayOut_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayout部門.Enter _
+    Private Sub cboLayout_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayout部門.Enter _
                                                                                  , cboLayout担当.Enter _
                                                                                  , cboLayout顧客.Enter _
                                                                                  , cboLayout割引.Enter _
