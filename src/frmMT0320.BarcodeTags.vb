@@ -33,10 +33,10 @@ Partial Public Class frmMT0320
     Private Sub txtTanto_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtTanto.KeyDown
 
         If e.KeyCode = Keys.Home Then
-            Dim myIndex As Integer = 14
+            Dim intMaster As Integer = 14
             Dim lngGetCode As Long
 
-            lngGetCode = fnc検索ByMasterGet(myIndex, lblTanto_NM)
+            lngGetCode = fnc検索ByMasterGet(intMaster, lblTanto_NM)
             ' Any value above -1, zero included, is taken as a picked code. Otherwise the label is
             ' rebuilt from the code already typed.
             If -1 < lngGetCode Then
@@ -51,10 +51,10 @@ Partial Public Class frmMT0320
     End Sub
 
     Private Sub txtTanto_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTanto.DoubleClick
-        Dim myIndex As Integer = 14
+        Dim intMaster As Integer = 14
         Dim lngGetCode As Long
 
-        lngGetCode = fnc検索ByMasterGet(myIndex, lblTanto_NM)
+        lngGetCode = fnc検索ByMasterGet(intMaster, lblTanto_NM)
         If -1 < lngGetCode Then
             txtTanto.Text = lngGetCode.ToString
             Me.ActiveControl = txtMAISUU
@@ -83,8 +83,8 @@ Partial Public Class frmMT0320
     Private Sub txt顧客_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txt顧客.KeyDown
         If e.KeyCode = Keys.Home Then
             Dim lngGetCode As Long
-            Dim myIndex As Integer = 22
-            lngGetCode = fnc検索ByMasterGet(myIndex, lbl顧客_NM)
+            Dim intMaster As Integer = 22
+            lngGetCode = fnc検索ByMasterGet(intMaster, lbl顧客_NM)
             If -1 < lngGetCode Then
                 txt顧客.Text = lngGetCode.ToString
                 Me.ActiveControl = txtMAISUU
@@ -96,8 +96,8 @@ Partial Public Class frmMT0320
     Private Sub txt顧客_DoubleClick(sender As Object, e As System.EventArgs) Handles txt顧客.DoubleClick
 
         Dim lngGetCode As Long
-        Dim myIndex As Integer = 22
-        lngGetCode = fnc検索ByMasterGet(myIndex, lbl顧客_NM)
+        Dim intMaster As Integer = 22
+        lngGetCode = fnc検索ByMasterGet(intMaster, lbl顧客_NM)
         If -1 < lngGetCode Then
             txt顧客.Text = lngGetCode.ToString
             Me.ActiveControl = txtMAISUU
@@ -106,20 +106,20 @@ Partial Public Class frmMT0320
 
     Private Sub txt顧客_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt顧客.Validated
         Dim blnRtn As Boolean
-        Dim intKokyaku As Long
+        Dim lngKokyaku As Long
 
         ' Val returns a Double that is narrowed to Long here. Empty or non-numeric text yields 0.
-        intKokyaku = Val(txt顧客.Text)
+        lngKokyaku = Val(txt顧客.Text)
         ' The company must be set before fncGetByCCD, which searches within it.
         gobjKmf.mintKaisya = gintIni会社
-        blnRtn = gobjKmf.fncGetByCCD(intKokyaku)
+        blnRtn = gobjKmf.fncGetByCCD(lngKokyaku)
         If blnRtn = True Then
             ' On a hit the text is rewritten from the number, so "007" becomes "7".
-            txt顧客.Text = intKokyaku.ToString
+            txt顧客.Text = lngKokyaku.ToString
             lbl顧客_NM.Text = gobjKmf.mudtKMF(0).mstrNM
         Else
             ' Code 0 clears the label. Any other unknown code shows the not-registered text.
-            If intKokyaku = 0 Then
+            If lngKokyaku = 0 Then
                 lbl顧客_NM.Text = ""
             Else
                 lbl顧客_NM.Text = "得意先コード 未登録"
@@ -254,13 +254,12 @@ Partial Public Class frmMT0320
         RemoveHandler TextEditCtrl.TextChanged, AddressOf TextEditCtrl_TextChanged
     End Sub
     Private Sub dgvTAG_CellBeginEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvTAG.CellBeginEdit
-        ' The names are swapped: intGyo holds the column index and intColumn the row index. A
-        ' header row (-1) returns before any message is shown.
-        Dim intGyo As Integer = e.ColumnIndex
-        Dim intColumn As Integer = e.RowIndex
+        ' A header row (-1) returns before any message is shown.
+        Dim intColumn As Integer = e.ColumnIndex
+        Dim intGyo As Integer = e.RowIndex
 
-        If intColumn < 0 Then Exit Sub
-        Select Case intGyo
+        If intGyo < 0 Then Exit Sub
+        Select Case intColumn
             Case 1
                 lblMessage.Text = "発行枚数を確認、入力して下さい"
             Case 10

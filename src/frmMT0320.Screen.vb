@@ -371,11 +371,11 @@ Partial Public Class frmMT0320
 
         Dim Pt As New System.Drawing.Printing.PrinterSettings
 
-        For Each Para As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+        For Each strPrinter As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
             ' IndexOf is a case-sensitive substring match, and an empty search string matches
             ' every installed printer.
-            If 0 <= Para.IndexOf(strFindPrinter) Then
-                cbo.Items.Add(Para)
+            If 0 <= strPrinter.IndexOf(strFindPrinter) Then
+                cbo.Items.Add(strPrinter)
             End If
         Next
 
@@ -386,12 +386,12 @@ Partial Public Class frmMT0320
 
     Private Sub SetJanParameta()
 
-        Dim para As String
-        Dim para2 As String
-        Dim para3 As String
-        Dim para4 As String
-        Dim para5 As String
-        Dim para6 As String
+        Dim strLayout部門 As String
+        Dim strLayout担当 As String
+        Dim strLayout顧客 As String
+        Dim strLayout割引 As String
+        Dim strLayout値引 As String
+        Dim strLayout他 As String
 
         txtJAN2桁_部門1.Text = ""
         With gobjSName
@@ -406,14 +406,14 @@ Partial Public Class frmMT0320
                 txtJAN2桁_部門1.Text = gobjSName.mudtSNAME(0).mdecVALUE1.ToString("00")
                 gdecLayOut部門 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut部門 > 0 Then
-                    For Each para In cboLayout部門.Items
+                    For Each strLayout部門 In cboLayout部門.Items
                         ' Val reads the leading number of the file name, e.g. "3_bumon.mllay"
                         ' gives 3. The loop does not stop, so the last matching file wins.
-                        If Val(para) = gdecLayOut部門 Then
+                        If Val(strLayout部門) = gdecLayOut部門 Then
                             ' Setting SelectedItem from code does not raise
                             ' SelectionChangeCommitted, so loading these defaults does not move
                             ' focus.
-                            cboLayout部門.SelectedItem = para
+                            cboLayout部門.SelectedItem = strLayout部門
                         End If
                     Next
                 End If
@@ -429,9 +429,9 @@ Partial Public Class frmMT0320
                 txtJAN2桁_担当者.Text = gobjSName.mudtSNAME(0).mdecVALUE1.ToString("00")
                 gdecLayOut担当者 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut担当者 > 0 Then
-                    For Each para2 In cboLayout担当.Items
-                        If Val(para2) = gdecLayOut担当者 Then
-                            cboLayout担当.SelectedItem = para2
+                    For Each strLayout担当 In cboLayout担当.Items
+                        If Val(strLayout担当) = gdecLayOut担当者 Then
+                            cboLayout担当.SelectedItem = strLayout担当
                         End If
                     Next
                 End If
@@ -447,9 +447,9 @@ Partial Public Class frmMT0320
                 txtJAN2桁_顧客.Text = gobjSName.mudtSNAME(0).mdecVALUE1.ToString("00")
                 gdecLayOut顧客 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut顧客 > 0 Then
-                    For Each para3 In cboLayout顧客.Items
-                        If Val(para3) = gdecLayOut顧客 Then
-                            cboLayout顧客.SelectedItem = para3
+                    For Each strLayout顧客 In cboLayout顧客.Items
+                        If Val(strLayout顧客) = gdecLayOut顧客 Then
+                            cboLayout顧客.SelectedItem = strLayout顧客
                         End If
                     Next
                 End If
@@ -466,9 +466,9 @@ Partial Public Class frmMT0320
                 txtJAN2桁_割引.Text = gobjSName.mudtSNAME(0).mdecVALUE1.ToString("00")
                 gdecLayOut割引 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut割引 > 0 Then
-                    For Each para4 In cboLayout割引.Items
-                        If Val(para4) = gdecLayOut割引 Then
-                            cboLayout割引.SelectedItem = para4
+                    For Each strLayout割引 In cboLayout割引.Items
+                        If Val(strLayout割引) = gdecLayOut割引 Then
+                            cboLayout割引.SelectedItem = strLayout割引
                         End If
                     Next
                 End If
@@ -484,9 +484,9 @@ Partial Public Class frmMT0320
                 txtJAN2桁_値引.Text = gobjSName.mudtSNAME(0).mdecVALUE1.ToString("00")
                 gdecLayOut値引 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut値引 > 0 Then
-                    For Each para5 In cboLayout値引.Items
-                        If Val(para5) = gdecLayOut値引 Then
-                            cboLayout値引.SelectedItem = para5
+                    For Each strLayout値引 In cboLayout値引.Items
+                        If Val(strLayout値引) = gdecLayOut値引 Then
+                            cboLayout値引.SelectedItem = strLayout値引
                         End If
                     Next
                 End If
@@ -501,9 +501,9 @@ Partial Public Class frmMT0320
             If gobjSName.fncその他名_get = True Then
                 gdecLayOut他 = gobjSName.mudtSNAME(0).mdecVALUE2
                 If gdecLayOut他 > 0 Then
-                    For Each para6 In cboLayout他.Items
-                        If Val(para6) = gdecLayOut他 Then
-                            cboLayout他.SelectedItem = para6
+                    For Each strLayout他 In cboLayout他.Items
+                        If Val(strLayout他) = gdecLayOut他 Then
+                            cboLayout他.SelectedItem = strLayout他
                         End If
                     Next
                 End If
@@ -732,14 +732,14 @@ Partial Public Class frmMT0320
 
         If e.KeyCode = Keys.Home Then
             ' The value 5 is passed as the search kind for this list.
-            Dim wstr会社CD As Integer = 5
+            Dim intMaster As Integer = 5
 
-            Dim JRetcode As Long = fnc検索ByMasterGet(wstr会社CD, lblBUMON_NM)
+            Dim lngGetCode As Long = fnc検索ByMasterGet(intMaster, lblBUMON_NM)
 
             ' A result above -1 counts as a selection; -1 means the search was left with nothing
             ' chosen.
-            If -1 < JRetcode Then
-                txtBUMON.Text = JRetcode.ToString
+            If -1 < lngGetCode Then
+                txtBUMON.Text = lngGetCode.ToString
 
                 '--- この様に使うこと。これ以外は、リセットのみで対応すること
                 Me.ActiveControl = txtPRICE
@@ -759,15 +759,15 @@ Partial Public Class frmMT0320
     Private Sub txtBUMON_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBUMON.DoubleClick
 
 
-        Dim wstr会社CD As Integer = 5
+        Dim intMaster As Integer = 5
 
-        Dim JRetcode As Long = fnc検索ByMasterGet(wstr会社CD, lblBUMON_NM)
+        Dim lngGetCode As Long = fnc検索ByMasterGet(intMaster, lblBUMON_NM)
 
         ' Same flow as the Home key, except that focus is also returned to the box when nothing is
         ' chosen.
-        If -1 < JRetcode Then
+        If -1 < lngGetCode Then
 
-            txtBUMON.Text = JRetcode.ToString
+            txtBUMON.Text = lngGetCode.ToString
 
             '--- この様に使うこと。これ以外は、リセットのみで対応すること
             Me.ActiveControl = txtPRICE

@@ -424,11 +424,11 @@ Partial Public Class frmMT0320
         Dim lngRet As Integer
         Dim i As Integer
         Dim strMsg As String = ""
-        Dim mintPortNo As Integer = 1
+        Dim intPortNo As Integer = 1
         Dim strLayoutPath As String = Application.StartupPath & "\Label\"
-        Dim blnBold As Boolean = False
+        Dim blnManual As Boolean = False
 
-        Dim objFileName As clsLabelTag.typeSATO.Item
+        Dim objItem As clsLabelTag.typeSATO.Item
         Dim objLabel As clsLabelTag.typeSATO
 
         If gblnASP = True Then
@@ -436,7 +436,7 @@ Partial Public Class frmMT0320
             Exit Sub
         End If
 
-        If CheckPrint(blnBold, blnTestPrint) = False Then Exit Sub
+        If CheckPrint(blnManual, blnTestPrint) = False Then Exit Sub
 
         ' Clear, test print and print are hidden during the run, so their keys, which check
         ' Visible, cannot empty its list or start a second run; while btn12 is hidden, no row is
@@ -463,49 +463,49 @@ Partial Public Class frmMT0320
 
             ' The string fields are cleared each row so a department row does not carry names left
             ' from an earlier goods row.
-            objFileName.strNM = ""
-            objFileName.strBUMON_NM = ""
-            objFileName.strSIIRE_NM = ""
-            objFileName.strMAKER_NM = ""
-            objFileName.strCOLOR_NM = ""
-            objFileName.strSIZE_NM = ""
-            objFileName.strHINBAN = ""
+            objItem.strNM = ""
+            objItem.strBUMON_NM = ""
+            objItem.strSIIRE_NM = ""
+            objItem.strMAKER_NM = ""
+            objItem.strCOLOR_NM = ""
+            objItem.strSIZE_NM = ""
+            objItem.strHINBAN = ""
 
             ' These fields come from every row; for goods rows, the block below replaces intBUMON
             ' and strBUMON_NM.
-            objFileName.intBUMON = dgvTAG.Rows(i).Cells("CODE").Value
-            objFileName.strBUMON_NM = dgvTAG.Rows(i).Cells("NM").Value.ToString
-            objFileName.decUKINS = dgvTAG.Rows(i).Cells("PRICE").Value
-            objFileName.lngJAN = dgvTAG.Rows(i).Cells("JAN").Value
+            objItem.intBUMON = dgvTAG.Rows(i).Cells("CODE").Value
+            objItem.strBUMON_NM = dgvTAG.Rows(i).Cells("NM").Value.ToString
+            objItem.decUKINS = dgvTAG.Rows(i).Cells("PRICE").Value
+            objItem.lngJAN = dgvTAG.Rows(i).Cells("JAN").Value
 
             If dgvTAG.Rows(i).Cells("TENDER").Value.ToString = "商品" Then
-                objFileName.intTENPO = dgvTAG.Rows(i).Cells("TENPO").Value
-                objFileName.intBUMON = dgvTAG.Rows(i).Cells("BUMON").Value
-                objFileName.intSIIRE = dgvTAG.Rows(i).Cells("SIIRE").Value
-                objFileName.intMAKER = dgvTAG.Rows(i).Cells("MAKER").Value
+                objItem.intTENPO = dgvTAG.Rows(i).Cells("TENPO").Value
+                objItem.intBUMON = dgvTAG.Rows(i).Cells("BUMON").Value
+                objItem.intSIIRE = dgvTAG.Rows(i).Cells("SIIRE").Value
+                objItem.intMAKER = dgvTAG.Rows(i).Cells("MAKER").Value
 
-                objFileName.strNM = dgvTAG.Rows(i).Cells("NM").Value.ToString
-                objFileName.strBUMON_NM = dgvTAG.Rows(i).Cells("BUMON_NM").Value.ToString
-                objFileName.strSIIRE_NM = dgvTAG.Rows(i).Cells("SIIRE_NM").Value.ToString
-                objFileName.strMAKER_NM = dgvTAG.Rows(i).Cells("MAKER_NM").Value.ToString
+                objItem.strNM = dgvTAG.Rows(i).Cells("NM").Value.ToString
+                objItem.strBUMON_NM = dgvTAG.Rows(i).Cells("BUMON_NM").Value.ToString
+                objItem.strSIIRE_NM = dgvTAG.Rows(i).Cells("SIIRE_NM").Value.ToString
+                objItem.strMAKER_NM = dgvTAG.Rows(i).Cells("MAKER_NM").Value.ToString
 
-                objFileName.decTEIKA = dgvTAG.Rows(i).Cells("TEIKA").Value
-                objFileName.decUKIN = dgvTAG.Rows(i).Cells("UKIN").Value
-                objFileName.decDKINS = dgvTAG.Rows(i).Cells("DKINS").Value
-                objFileName.decDKIN = dgvTAG.Rows(i).Cells("DKIN").Value
+                objItem.decTEIKA = dgvTAG.Rows(i).Cells("TEIKA").Value
+                objItem.decUKIN = dgvTAG.Rows(i).Cells("UKIN").Value
+                objItem.decDKINS = dgvTAG.Rows(i).Cells("DKINS").Value
+                objItem.decDKIN = dgvTAG.Rows(i).Cells("DKIN").Value
 
-                objFileName.strHINBAN = dgvTAG.Rows(i).Cells("HINBAN").Value.ToString
-                objFileName.strCOLOR_NM = dgvTAG.Rows(i).Cells("COLOR_NM").Value.ToString
-                objFileName.strSIZE_NM = dgvTAG.Rows(i).Cells("SIZE_NM").Value.ToString
-                objFileName.intCOLONO = dgvTAG.Rows(i).Cells("COLONO").Value
+                objItem.strHINBAN = dgvTAG.Rows(i).Cells("HINBAN").Value.ToString
+                objItem.strCOLOR_NM = dgvTAG.Rows(i).Cells("COLOR_NM").Value.ToString
+                objItem.strSIZE_NM = dgvTAG.Rows(i).Cells("SIZE_NM").Value.ToString
+                objItem.intCOLONO = dgvTAG.Rows(i).Cells("COLONO").Value
 
             End If
 
             ' A test print sends one copy, and the loop leaves after the first row.
             If blnTestPrint = True Then
-                objFileName.intMAISUU = 1
+                objItem.intMAISUU = 1
             Else
-                objFileName.intMAISUU = dgvTAG.Rows(i).Cells("MAISUU").Value
+                objItem.intMAISUU = dgvTAG.Rows(i).Cells("MAISUU").Value
             End If
 
             With MLmeControl1
@@ -523,11 +523,11 @@ Partial Public Class frmMT0320
             ' settings are set.
             objLabel = New clsLabelTag.typeSATO(MLmeControl1)
 
-            lngRet = objLabel.SetItemData(objFileName)
+            lngRet = objLabel.SetItemData(objItem)
 
             ' A layout failure skips only this row; the progress bar is not advanced for it.
             If lngRet <> 0 Then
-                strMsg = objFileName.lngJAN2.ToString & " " _
+                strMsg = objItem.lngJAN2.ToString & " " _
                         & "レイアウトの作成に失敗しました。" & lngRet.ToString
                 MessageBox.Show(strMsg, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 objLabel = Nothing
@@ -535,7 +535,7 @@ Partial Public Class frmMT0320
             End If
 
             ' If the port cannot be opened, all remaining rows are abandoned.
-            lngRet = MLmeControl1.OpenPort(mintPortNo)
+            lngRet = MLmeControl1.OpenPort(intPortNo)
 
             If lngRet <> 0 Then
                 strMsg = "プリンター オープンエラー。" & lngRet.ToString
