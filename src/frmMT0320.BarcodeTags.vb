@@ -413,7 +413,7 @@ Partial Public Class frmMT0320
 
                         strDATA(16) = fncGetNM_MyTable(gdtbBUMON, .mudtSYOHN(0).mintBUMON)
                         ' A name returned as 未登録 is blanked so the cell stays empty instead.
-                        If strDATA(16).ToString = "未登録" Then strDATA(16) = ""
+                        If strDATA(16).ToString = C_NM_NG Then strDATA(16) = ""
 
                         gobjSiire.mintKAISYA = gintIni会社
                         gobjSiire.mintCD = .mudtSYOHN(0).mintSIIRE

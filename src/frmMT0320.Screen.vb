@@ -97,7 +97,7 @@ Partial Public Class frmMT0320
         strDir = System.Windows.Forms.Application.StartupPath
         ' The utility is looked up beside the running program, not in the client folder used for
         ' tag data.
-        strDir = strDir & "\Label"
+        strDir = strDir & C_DIR_LABEL
 
         strFName = strDir & "\" & UTILNAME
 
@@ -266,20 +266,6 @@ Partial Public Class frmMT0320
 
     Private Sub Init_FuncPanel()
 
-        Dim BkColor As Color
-
-        BkColor = Color.Black
-        Dim ClRED As Color = Color.FromArgb(40, 255, 40)
-        Dim ClYELLOW As Color = Color.FromArgb(255, 130, 0)
-        Dim ClMAGENTA As Color = Color.FromArgb(255, 0, 130)
-        Dim ClCYAN As Color = Color.FromArgb(0, 130, 255)
-
-        Dim ClWHITE As Color = Color.FromArgb(235, 235, 235)
-        Dim ClYELLOW_GREEN As Color = Color.FromArgb(190, 255, 190)
-        Dim ClCYAN_GREEN As Color = Color.FromArgb(255, 255, 190)
-        Dim ClRED_PURPLE As Color = Color.FromArgb(255, 190, 255)
-        Dim ClGREEN_PURPLE As Color = Color.FromArgb(190, 255, 255)
-
         With Me
             '................................................
             '　　ボタンのアサイン
@@ -293,19 +279,19 @@ Partial Public Class frmMT0320
             .btn03.BackColor = Color.LightPink
             .btn03.ForeColor = Color.Red
 
-            .btn04.BackColor = ClWHITE
-            .btn04.ForeColor = BkColor
+            .btn04.BackColor = gcolBフリー
+            .btn04.ForeColor = gcolFフリー
 
             ' 商品一覧表を呼ぶ機能
-            .btn05.BackColor = ClYELLOW_GREEN
-            .btn05.ForeColor = ClRED
+            .btn05.BackColor = gcolB新規
+            .btn05.ForeColor = gcolF全選択
 
-            .btn06.BackColor = ClCYAN_GREEN
-            .btn06.ForeColor = ClYELLOW
+            .btn06.BackColor = gcolB変更
+            .btn06.ForeColor = gcolF全解除
 
             '未使用 今後の追加機能
-            .btn09.BackColor = ClGREEN_PURPLE
-            .btn09.ForeColor = ClCYAN
+            .btn09.BackColor = gcolB印字
+            .btn09.ForeColor = gcolF印字
 
             .btn11.BackColor = Color.LightGray
             .btn11.ForeColor = Color.Black
@@ -368,8 +354,6 @@ Partial Public Class frmMT0320
     End Sub
 
     Private Sub SetPrinterDrivers(ByVal strFindPrinter As String, ByVal cbo As ComboBox)
-
-        Dim Pt As New System.Drawing.Printing.PrinterSettings
 
         For Each strPrinter As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
             ' IndexOf is a case-sensitive substring match, and an empty search string matches

@@ -73,7 +73,7 @@ Partial Public Class frmMT0320
         Dim strMsg As String
         Dim strLayoutPath As String
 
-        strLayoutPath = Application.StartupPath & "\Label"
+        strLayoutPath = Application.StartupPath & C_DIR_LABEL
 
         CntHP.mcntHP_Disp()
         lblMessage.Text = " 初期情報を取得中・・・  しばらくお待ち下さい"
@@ -175,11 +175,7 @@ Partial Public Class frmMT0320
 
 #Region "キープレス処理"
     Private Sub frmMT0320_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Const ProcName As String = "frmMT0320_KeyDown"
         ' The handlers called below ignore their EventArgs, so Nothing is passed.
-        Dim dummy As System.EventArgs
-        dummy = Nothing
-
         Select Case e.KeyCode
             Case Is = Keys.Up
                 ' Up is ignored on this combo, so focus stays on it.
@@ -200,20 +196,20 @@ Partial Public Class frmMT0320
             Case Is = Keys.F1    'Newset
                 ' Each function key acts only while its button is visible, so hiding a button also
                 ' disables its key.
-                If btn01.Visible = True Then Call btn01_Click(sender, dummy)
+                If btn01.Visible = True Then Call btn01_Click(sender, Nothing)
             Case Is = Keys.F3    'All 商品
-                If btn03.Visible = True Then Call btn03_Click(sender, dummy)
+                If btn03.Visible = True Then Call btn03_Click(sender, Nothing)
             Case Is = Keys.F4    'Copy種別
                 If btn04.Visible = True Then Call CallLayoutUtilty()
             Case Is = Keys.F5    '
-                If btn05.Visible = True Then Call btn05_Click(sender, dummy)
+                If btn05.Visible = True Then Call btn05_Click(sender, Nothing)
             Case Is = Keys.F6    'ソート
-                If btn06.Visible = True Then Call btn06_Click(sender, dummy)
+                If btn06.Visible = True Then Call btn06_Click(sender, Nothing)
             Case Is = Keys.F7    'PassWord
             Case Is = Keys.F9    'テストプリント
                 If btn09.Visible = True Then Call PrintExecute(True)
             Case Is = Keys.F11    '
-                If btn11.Visible = True Then Call btn11_Click(sender, dummy)
+                If btn11.Visible = True Then Call btn11_Click(sender, Nothing)
             Case Is = Keys.F12    '登録
                 ' In remote-desktop mode, PrintExecute goes to CreateExecute instead of printing.
                 If btn12.Visible = True Then Call PrintExecute(False)
@@ -425,7 +421,7 @@ Partial Public Class frmMT0320
         Dim i As Integer
         Dim strMsg As String = ""
         Dim intPortNo As Integer = 1
-        Dim strLayoutPath As String = Application.StartupPath & "\Label\"
+        Dim strLayoutPath As String = Application.StartupPath & C_DIR_LABEL & "\"
         Dim blnManual As Boolean = False
 
         Dim objItem As clsLabelTag.typeSATO.Item
